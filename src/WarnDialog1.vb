@@ -1,0 +1,3 @@
+Public Class WarnDialog1
+
+End Class
