@@ -72,7 +72,7 @@ Public Class Form1
 
         NumericUpDown1.Maximum = tn
         NumericUpDown2.Maximum = tn
-        NumericUpDown1.Value = 1
+        NumericUpDown1.Value = Math.Min(1, tn)
         NumericUpDown2.Value = tn
 
         TextBox1.Text = OpenFileDialog1.FileName
@@ -386,7 +386,7 @@ Public Class Form1
 
         NumericUpDown1.Maximum = tn
         NumericUpDown2.Maximum = tn
-        NumericUpDown1.Value = 1
+        NumericUpDown1.Value = Math.Min(1, tn)
         NumericUpDown2.Value = tn
     End Sub
 End Class

@@ -159,6 +159,11 @@ Public Class Form1Tests
                      Open(f, odd, "OK")
                      Assert.Equal({odd, "1"}, {f.TextBox1.Text, f.TextBox2.Text})
                      Assert.True(f.RadioButton2.Checked And f.Button1.Enabled)
+
+                     ' Shorter than a block: no block, and the range goes to 0.
+                     Dim tiny As String = MakeSized("short", 104)
+                     Open(f, tiny, "OK")
+                     Assert.Equal({tiny, "0", "0", "0"}, {f.TextBox1.Text, f.TextBox2.Text, f.NumericUpDown1.Value.ToString, f.NumericUpDown2.Value.ToString})
                  End Sub)
     End Sub
 
@@ -176,6 +181,10 @@ Public Class Form1Tests
                      Assert.Equal({"1", "622573"}, {f.TextBox2.Text, f.all_num.Text})
                      f.RadioButton1.PerformClick()
                      Assert.Equal({"2", "622592"}, {f.TextBox2.Text, f.all_num.Text})
+                     ' A type whose block is longer than the file gives no block.
+                     Open(f, MakeSized("one", 311300))
+                     f.RadioButton2.PerformClick()
+                     Assert.Equal({"0", "0", "0"}, {f.TextBox2.Text, f.NumericUpDown1.Value.ToString, f.NumericUpDown2.Value.ToString})
                  End Sub)
     End Sub
 
