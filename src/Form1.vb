@@ -105,6 +105,7 @@ Public Class Form1
         ' = 0 To num_blk - 2" it equals num_blk - 1, so the 3-byte sample is numbered 8192.
         Dim k As Integer
         Call disable_cont()
+        GroupBox3.Enabled = False
         ch_cb(0) = cb01
         ch_cb(1) = cb02
         ch_cb(2) = cb03
@@ -269,6 +270,7 @@ Public Class Form1
         Call enable_cont()
     End Sub
     Sub enable_cont()
+        GroupBox3.Enabled = True
         GroupBox1.Enabled = True
         GroupBox2.Enabled = True
         Button1.Enabled = True
