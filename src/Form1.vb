@@ -198,76 +198,79 @@ Public Class Form1
                 num_blk = 8192
         End Select
 
-        For i As Integer = 0 To Int32.Parse(TextBox2.Text) - 1
-            ' Each block starts with a big-endian Int32 equal to its zero-based number. A mismatch
-            ' stops the run, and files already written stay.
-            fs.Read(dt32bf, 0, dt32bf.Length)
-            ' BitConverter uses machine byte order, so the big-endian file bytes are reversed
-            ' first on little-endian machines.
-            Call change_endian(dt32bf)
-            dt32int = BitConverter.ToInt32(dt32bf, 0)
-            If dt32int <> i Then
-                MessageBox.Show("Invalied data file structure!", "Error")
-                fs.Close()
-                fs.Dispose()
-                Call enable_cont()
-                Return
-            End If
-            For j As Integer = 0 To 18
-                If blk_dt(i) And ch_bl(j) Then
-                    ' Name is "<input>.chNN_nMMM", e.g. "run.dat.ch05_n007". An existing file is
-                    ' overwritten.
-                    sw = New StreamWriter(FolderBrowserDialog1.SelectedPath + "\" + inp_inf.Name + ".ch" + (String.Format("{0,2:00}", (j + 1))) + "_n" + ((i + 1).ToString.PadLeft(lnn, "0")), False)
+        Try
+            For i As Integer = 0 To Int32.Parse(TextBox2.Text) - 1
+                ' Each block starts with a big-endian Int32 equal to its zero-based number. A mismatch
+                ' stops the run, and files already written stay.
+                fs.Read(dt32bf, 0, dt32bf.Length)
+                ' BitConverter uses machine byte order, so the big-endian file bytes are reversed
+                ' first on little-endian machines.
+                Call change_endian(dt32bf)
+                dt32int = BitConverter.ToInt32(dt32bf, 0)
+                If dt32int <> i Then
+                    MessageBox.Show("Invalied data file structure!", "Error")
+                    fs.Close()
+                    fs.Dispose()
+                    Call enable_cont()
+                    Return
                 End If
-                If file_type = 0 Or file_type = 1 Then
-                    ' Every sample is read even for masked blocks and channels, because the stream
-                    ' has no per-channel marker and skipping a read would shift all later data.
-                    For k = 0 To num_blk - 1
-                        fs.Read(dt32bf, 0, dt32bf.Length)
-                        If blk_dt(i) And ch_bl(j) Then
-                            Call change_endian(dt32bf)
-                            dt32int = BitConverter.ToInt32(dt32bf, 0)
-                            ' Sample number is padded to width 4 and value to width 10, separated
-                            ' by a comma.
-                            sw.WriteLine(String.Format("{0,4:0},{1,10:0}", (k + 1), dt32int))
-                        End If
-                    Next
-                Else
-                    For k = 0 To num_blk - 2
-                        fs.Read(dt32bf, 0, dt32bf.Length)
-                        If blk_dt(i) And ch_bl(j) Then
-                            Call change_endian(dt32bf)
-                            dt32int = BitConverter.ToInt32(dt32bf, 0)
-                            sw.WriteLine(String.Format("{0,4:0},{1,10:0}", (k + 1), dt32int))
-                        End If
-                    Next
-                    ' In type 2 the last sample of each channel is 3 bytes. It is read to stay
-                    ' aligned but written as 0, and the buffer goes back to 4 bytes below before
-                    ' the next block index is read.
-                    ReDim dt32bf(2)
-                    fs.Read(dt32bf, 0, dt32bf.Length)
+                For j As Integer = 0 To 18
                     If blk_dt(i) And ch_bl(j) Then
-                        Call change_endian(dt32bf)
-                        dt32int = 0
-                        sw.WriteLine((String.Format("{0,4:0},{1,10:0}", (k + 1), dt32int)))
+                        ' Name is "<input>.chNN_nMMM", e.g. "run.dat.ch05_n007". An existing file is
+                        ' overwritten.
+                        sw = New StreamWriter(FolderBrowserDialog1.SelectedPath + "\" + inp_inf.Name + ".ch" + (String.Format("{0,2:00}", (j + 1))) + "_n" + ((i + 1).ToString.PadLeft(lnn, "0")), False)
                     End If
-                    ReDim dt32bf(3)
-                End If
-                If blk_dt(i) And ch_bl(j) Then
-                    sw.Close()
-                End If
+                    If file_type = 0 Or file_type = 1 Then
+                        ' Every sample is read even for masked blocks and channels, because the stream
+                        ' has no per-channel marker and skipping a read would shift all later data.
+                        For k = 0 To num_blk - 1
+                            fs.Read(dt32bf, 0, dt32bf.Length)
+                            If blk_dt(i) And ch_bl(j) Then
+                                Call change_endian(dt32bf)
+                                dt32int = BitConverter.ToInt32(dt32bf, 0)
+                                ' Sample number is padded to width 4 and value to width 10, separated
+                                ' by a comma.
+                                sw.WriteLine(String.Format("{0,4:0},{1,10:0}", (k + 1), dt32int))
+                            End If
+                        Next
+                    Else
+                        For k = 0 To num_blk - 2
+                            fs.Read(dt32bf, 0, dt32bf.Length)
+                            If blk_dt(i) And ch_bl(j) Then
+                                Call change_endian(dt32bf)
+                                dt32int = BitConverter.ToInt32(dt32bf, 0)
+                                sw.WriteLine(String.Format("{0,4:0},{1,10:0}", (k + 1), dt32int))
+                            End If
+                        Next
+                        ' In type 2 the last sample of each channel is 3 bytes. It is read to stay
+                        ' aligned but written as 0, and the buffer goes back to 4 bytes below before
+                        ' the next block index is read.
+                        ReDim dt32bf(2)
+                        fs.Read(dt32bf, 0, dt32bf.Length)
+                        If blk_dt(i) And ch_bl(j) Then
+                            Call change_endian(dt32bf)
+                            dt32int = 0
+                            sw.WriteLine((String.Format("{0,4:0},{1,10:0}", (k + 1), dt32int)))
+                        End If
+                        ReDim dt32bf(3)
+                    End If
+                    If blk_dt(i) And ch_bl(j) Then
+                        sw.Close()
+                    End If
 
-                ' Progress is counted in data bytes, matching all_num.
-                cur_num.Text = ((i * num_blk * 19 + j * num_blk + k + 1) * 4).ToString
-                ProgressBar1.Value = (100 * Int64.Parse(cur_num.Text) / Int64.Parse(all_num.Text))
-                Application.DoEvents()
+                    ' Progress is counted in data bytes, matching all_num.
+                    cur_num.Text = ((i * num_blk * 19 + j * num_blk + k + 1) * 4).ToString
+                    ProgressBar1.Value = (100 * Int64.Parse(cur_num.Text) / Int64.Parse(all_num.Text))
+                    Application.DoEvents()
 
+                Next
             Next
-        Next
-
-        fs.Close()
-        fs.Dispose()
-        Call enable_cont()
+        Finally
+            If sw IsNot Nothing Then sw.Close()
+            fs.Close()
+            fs.Dispose()
+            Call enable_cont()
+        End Try
     End Sub
     Sub enable_cont()
         GroupBox3.Enabled = True
