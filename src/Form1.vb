@@ -183,7 +183,7 @@ Public Class Form1
         ndlg.Dispose()
 
         Dim inp_inf As New FileInfo(OpenFileDialog1.FileName)
-        Dim fs As New FileStream(OpenFileDialog1.FileName, FileMode.Open)
+        Dim fs As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
         Dim sw As StreamWriter
         ' Digits of the block count, e.g. 250 blocks gives 3, so block 7 becomes "_n007".
         Dim lnn As Int32 = Int32.Parse(TextBox2.Text).ToString.Length + 0
