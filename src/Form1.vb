@@ -144,7 +144,7 @@ Public Class Form1
         Dim blk_dt(Int32.Parse(TextBox2.Text) - 1) As Boolean 'True:output False:masked'
         For i As Integer = 0 To Int32.Parse(TextBox2.Text) - 1
             ' The range controls are 1-based and i is 0-based.
-            If (((NumericUpDown1.Value - 1 <= i) And (NumericUpDown2.Value - 1 >= i))) Then
+            If (NumericUpDown1.Value - 1 <= i) And (NumericUpDown2.Value - 1 >= i) Then
                 blk_dt(i) = True
             Else
                 blk_dt(i) = False
@@ -186,7 +186,7 @@ Public Class Form1
         Dim fs As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
         Dim sw As StreamWriter
         ' Digits of the block count, e.g. 250 blocks gives 3, so block 7 becomes "_n007".
-        Dim lnn As Int32 = Int32.Parse(TextBox2.Text).ToString.Length + 0
+        Dim lnn As Int32 = Int32.Parse(TextBox2.Text).ToString.Length
         Dim dt32bf(3) As Byte
         Dim dt32int As Int32
         Select Case file_type
@@ -250,7 +250,7 @@ Public Class Form1
                         If blk_dt(i) And ch_bl(j) Then
                             Call change_endian(dt32bf)
                             dt32int = 0
-                            sw.WriteLine((String.Format("{0,4:0},{1,10:0}", (k + 1), dt32int)))
+                            sw.WriteLine(String.Format("{0,4:0},{1,10:0}", (k + 1), dt32int))
                         End If
                         ReDim dt32bf(3)
                     End If
