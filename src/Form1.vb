@@ -46,7 +46,7 @@ Public Class Form1
             warndlg.Dispose()
         End If
         Dim tn As Int64
-        Select Case file_type 'type select(missing)'
+        Select Case file_type 'type select'
             Case 0
                 tn = Math.Truncate(inp_inf.Length / 311300)
             Case 1
@@ -367,7 +367,7 @@ Public Class Form1
         End If
         Dim inp_inf As New FileInfo(OpenFileDialog1.FileName)
         Dim tn As Int64
-        Select Case file_type 'type select(missing)'
+        Select Case file_type 'type select'
             Case 0
                 tn = Math.Truncate(inp_inf.Length / 311300)
             Case 1
