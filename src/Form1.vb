@@ -83,7 +83,6 @@ Public Class Form1
         ' PerformClick only raises Click when btSelall can be selected, so enable_cont above must
         ' run first or the checkboxes keep their old state.
         Call btSelall.PerformClick()
-        GroupBox3.Enabled = True
         ' The programmatic radio change must not run the handler as a user override.
         Me.dnt_cng = True
         Select Case file_type
@@ -209,9 +208,6 @@ Public Class Form1
                 dt32int = BitConverter.ToInt32(dt32bf, 0)
                 If dt32int <> i Then
                     MessageBox.Show("Invalied data file structure!", "Error")
-                    fs.Close()
-                    fs.Dispose()
-                    Call enable_cont()
                     Return
                 End If
                 For j As Integer = 0 To 18
